@@ -1,0 +1,49 @@
+Public Class Form文字列変換
+    ''' <summary>
+    ''' Must be set before a convert button is clicked.
+    ''' </summary>
+    Public Form計算メモ As Form計算メモ
+    Private Sub Form文字列変換_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        ' The saved value must lie in 0 to 4, or setting SelectedIndex throws.
+        ComboBox処理対象.SelectedIndex = My.Settings.計算文字変更対象
+        Formをマウス位置に配置(Me, Button閉じる)
+        Button閉じる.Select()
+    End Sub
+    '
+    ' 置き換えするものを取得
+    Private Function Get処理対象() As Integer
+        ' Maps list position to the code 半角化 and 全角化 take: item 2 gives 4, item 4 gives 1. No
+        ' selection leaves 0.
+        Dim h As Integer
+        Select Case ComboBox処理対象.SelectedIndex
+            Case 0
+                h = 0
+            Case 1
+                h = 2
+            Case 2
+                h = 4
+            Case 3
+                h = 3
+            Case 4
+                h = 1
+        End Select
+        Return h
+    End Function
+    Private Sub ComboBox処理対象_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox処理対象.SelectedIndexChanged
+        My.Settings.計算文字変更対象 = ComboBox処理対象.SelectedIndex
+    End Sub
+    Private Sub Button閉じる_Click(sender As Object, e As EventArgs) Handles Button閉じる.Click
+        Close()
+    End Sub
+
+    Private Sub Button半角化_Click_1(sender As Object, e As EventArgs) Handles Button半角化.Click
+        With Form計算メモ
+            .TextBox1.Text = 半角化(.TextBox1.Text, Get処理対象)
+        End With
+    End Sub
+    Private Sub Button全角化_Click_1(sender As Object, e As EventArgs) Handles Button全角化.Click
+        With Form計算メモ
+            .TextBox1.Text = 全角化(.TextBox1.Text, Get処理対象)
+        End With
+    End Sub
+End Class
