@@ -445,8 +445,12 @@ Public Class Form計算メモ
         ' Sampling half a line down at x = 4 lands inside the line's text. Font高 is set by 答え欄表示,
         ' so a call before that samples at the very top.
         Dim p As New Point(4, y + Font高 / 2)
+        ' Mono's TextBox leaves the scroll offset out of GetCharIndexFromPosition and gives it as
+        ' the position of index 0, so it is added back there. It also counts lines from 1, .NET's
+        ' from 0; less the line of index 0 the result is 0-based on both.
+        If Type.GetType("Mono.Runtime") IsNot Nothing Then p.Y += TextBox1.GetPositionFromCharIndex(0).Y
         Dim i As Integer = TextBox1.GetCharIndexFromPosition(p)
-        Return TextBox1.GetLineFromCharIndex(i)
+        Return TextBox1.GetLineFromCharIndex(i) - TextBox1.GetLineFromCharIndex(0)
     End Function
     Private Sub TextBox1_TextChanged(sender As Object, e As EventArgs) Handles TextBox1.TextChanged
         ' Changes made before the form can take focus, such as the settings binding filling the
