@@ -19,6 +19,8 @@ Public Class Form計算メモ
         SettingsFolder_Save = IO.Path.Combine(My.Application.Info.DirectoryPath, "Save")
 
         RichTextBoxA.LanguageOption = System.Windows.Forms.RichTextBoxLanguageOptions.UIFonts
+        ' Mono gives every TextBox a ContextMenu of its own, which would hide ContextMenuStrip1.
+        TextBox1.ContextMenu = Nothing
 
         Me.Location = My.Settings.Window位置
 
