@@ -134,11 +134,7 @@ Public Class mcCalc
         Dim 名 As String = 式.Substring(p0, 位置 - p0)
         If 名 = "pi" Then Return Math.PI
 
-        ' A function takes one argument, always in parentheses.
-        Select Case 名
-            Case "sqrt", "abs", "sin", "cos", "tan", "log", "exp"
-            Case Else : Return 失敗()
-        End Select
+        ' A function takes one argument, always in parentheses; any other name fails.
         If 次の文字() <> "("c Then Return 失敗()
         Dim a As Double = 要素()
         Select Case 名
@@ -148,7 +144,8 @@ Public Class mcCalc
             Case "cos" : Return Math.Cos(a)
             Case "tan" : Return Math.Tan(a)
             Case "log" : Return Math.Log(a)
-            Case Else : Return Math.Exp(a)
+            Case "exp" : Return Math.Exp(a)
+            Case Else : Return 失敗()
         End Select
     End Function
 
