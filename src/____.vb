@@ -55,7 +55,7 @@ Public Class Form計算メモ
     Public Sub 書式設定()
         Dim data As String = My.Settings.書式リスト
         ' Each line of the setting is one format; an empty setting still yields one empty entry.
-        Dim reg() As String = Split(data, vbCrLf) '改行区切り
+        Dim reg() As String = Split(Replace(data, vbCrLf, vbLf), vbLf) '改行区切り (CRLF or a bare LF)
         With ComboBox書式
             .Items.Clear()
             For Each r As String In reg

@@ -135,13 +135,13 @@ Public Class FormsTests
 
         開いたら(Of Form書式リスト)(
             Sub(l)
-                l.TextBox1.Text = "0.0" & vbCrLf & "#,##0"
+                l.TextBox1.Text = "0.0" & vbCrLf & "#,##0" & vbLf & "0.0000"
                 l.ButtonOK.PerformClick()
             End Sub)
         窓.Button書式リスト.PerformClick()
         Assert.True(窓.IsDisposed)
         発生(f.ComboBox書式, "OnDropDown", EventArgs.Empty)
-        Assert.Equal({"0.0", "#,##0"}, f.ComboBox書式.Items.Cast(Of String))
+        Assert.Equal({"0.0", "#,##0", "0.0000"}, f.ComboBox書式.Items.Cast(Of String))
         f.Close()
     End Sub
 
