@@ -534,9 +534,13 @@ Public Class Form計算メモ
             For i As Integer = 0 To .Lines.Length - 1
                 Dim lin As String = .Lines(i)
                 Dim ans As String = ""
-                If RichTextBoxA.Lines.Length > i Then
-                    ans = RichTextBoxA.Lines(i)
-
+                ' The answer column holds only the visible rows, so every line's answer is taken
+                ' from the last pass, formatted as 答え欄表示 shows it.
+                If i <= LineMax Then
+                    Select Case 計算状態(i)
+                        Case "+"c : ans = 書式化(計算結果(i), ComboBox書式.Text)
+                        Case "="c : ans = 計算結果(i).ToString
+                    End Select
                 End If
 
                 Dim e As String = ""

@@ -58,6 +58,12 @@ Public Class CalcTests
 
         Assert.NotEqual("2", f.RichTextBoxA.Lines(0))
         Assert.Contains("120", f.RichTextBoxA.Lines)
+
+        ' Copying all still pairs every line with its own answer.
+        開いたら(Of Formメニュー)(Sub(m) m.BコピーA.PerformClick())
+        f.Buttonメニュー.PerformClick()
+        Assert.StartsWith("1*2" & vbTab & "=" & vbTab & "2" & vbCrLf, Clipboard.GetText)
+        Assert.Contains("60*2" & vbTab & "=" & vbTab & "120" & vbCrLf, Clipboard.GetText)
         f.Close()
     End Sub
 
