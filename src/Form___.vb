@@ -523,8 +523,11 @@ Public Class Form計算式
             Dim 行 As Int32         'Integer
             For 行 = 0 To (.Lines.Length - 1)
                 Dim 計算結果 As String = ""
-                If TextBoxA.Lines.Length > 行 Then
-                    計算結果 = TextBoxA.Lines(行)
+                ' TextBoxA holds only the visible rows, so each line's answer comes from the last
+                ' pass, in the form 答えデータ表示 gives it.
+                If 行 <= Me.LineMax AndAlso 正常計算(行) Then
+                    計算結果 = Me.計算結果(行)
+                    If ComboBox書式.Text <> "" Then 計算結果 = 書式化(Me.計算結果(行), ComboBox書式.Text)
                 End If
 
                 ' Row format is result, TAB, "=" (only when there is a result), TAB, expression. A
