@@ -12,7 +12,7 @@ Module Module1
     ''' </summary>
     Public Function Get短縮Menuパス(path As String) As String
         Dim 文字数 = Len(SettingsFolder_Save)
-        If B_Left(path, 文字数) <> SettingsFolder_Save Then Return path
+        If B_Left(path, 文字数 + 1) <> SettingsFolder_Save & IO.Path.DirectorySeparatorChar Then Return path
         Return Mid(path, 文字数 + 2)
     End Function
 
@@ -27,8 +27,9 @@ Module Module1
     Public Const is英数字 = 4
 
     Public Function 解像度倍数取得(m As Form) As Double
-        Dim g As Graphics = Graphics.FromHwnd(m.Handle)
-        Return g.DpiX / 96
+        Using g As Graphics = Graphics.FromHwnd(m.Handle)
+            Return g.DpiX / 96
+        End Using
     End Function
 
     Public Sub SetClipText(txt As String)
