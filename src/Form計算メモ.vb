@@ -220,7 +220,7 @@ Public Class Form計算メモ
         Dim sw As Boolean = False
         Dim 文字列 As String = ""
 
-        Dim fin As SimpleCallback = CType(
+        Dim fin As Action =
                         Sub()
                             If 変数.ContainsKey(文字列) Then
                                 ' A digit right before the name means multiplication: with x = 3,
@@ -235,7 +235,7 @@ Public Class Form計算メモ
                             Else
                                 sb.Append(文字列)
                             End If
-                        End Sub, SimpleCallback)
+                        End Sub
 
         For i As Integer = 0 To 計算式.Length - 1
             Dim c As Char = 計算式(i)
