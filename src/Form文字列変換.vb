@@ -12,20 +12,19 @@ Public Class Form文字列変換
     '
     ' 置き換えするものを取得
     Private Function Get処理対象() As Integer
-        ' Maps list position to the code 半角化 and 全角化 take: item 2 gives 4, item 4 gives 1. No
-        ' selection leaves 0.
+        ' Maps list position to the code 半角化 and 全角化 take. No selection leaves is全て.
         Dim h As Integer
         Select Case ComboBox処理対象.SelectedIndex
             Case 0
-                h = 0
+                h = is全て
             Case 1
-                h = 2
+                h = is算術記号
             Case 2
-                h = 4
+                h = is英数字
             Case 3
-                h = 3
+                h = is数式
             Case 4
-                h = 1
+                h = is数字
         End Select
         Return h
     End Function

@@ -158,7 +158,7 @@ Public Class Form計算メモ
         If line = "" Then Exit Function
 
 
-        line = 半角化(line, 3)
+        line = 半角化(line, is数式)
 
         '変数代入を検索
         Dim re1 As New System.Text.RegularExpressions.Regex("\s*(\w+)\s*=(.*)", System.Text.RegularExpressions.RegexOptions.IgnoreCase)

@@ -93,9 +93,9 @@ Public Class Form計算式
 
         Dim s As String = TextBox1.Lines(行)
 
-        ' 3 is 数式, not 算術記号: digits, . = / * + - ( ) are narrowed and ÷ × become / * before the
+        ' 数式, not 算術記号: digits, . = / * + - ( ) are narrowed and ÷ × become / * before the
         ' regex and the character filter see the line.
-        s = 半角化(s, 3)        '３は、算術記号を対象にした半角化。
+        s = 半角化(s, 数式)
 
         ' Not anchored, so the first "word =" anywhere in the line makes it an assignment, and
         ' everything after that "=" becomes the expression.
@@ -288,7 +288,7 @@ Public Class Form計算式
     End Function
 
     ''' <summary>
-    ''' These values are passed as 処理対象. 行計算 passes 3 directly, which is 数式.
+    ''' These values are passed as 処理対象.
     ''' </summary>
     Const 全て As Integer = 0
     Const 数字 As Integer = 1
