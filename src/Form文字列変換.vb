@@ -35,12 +35,12 @@ Public Class Form文字列変換
         Close()
     End Sub
 
-    Private Sub Button半角化_Click_1(sender As Object, e As EventArgs) Handles Button半角化.Click
+    Private Sub Button半角化_Click(sender As Object, e As EventArgs) Handles Button半角化.Click
         With Form計算メモ
             .TextBox1.Text = 半角化(.TextBox1.Text, Get処理対象)
         End With
     End Sub
-    Private Sub Button全角化_Click_1(sender As Object, e As EventArgs) Handles Button全角化.Click
+    Private Sub Button全角化_Click(sender As Object, e As EventArgs) Handles Button全角化.Click
         With Form計算メモ
             .TextBox1.Text = 全角化(.TextBox1.Text, Get処理対象)
         End With

@@ -15,7 +15,7 @@ Public Class Form計算メモ
 
     Private FileName As String = ""
 
-    Private Sub Form計算式_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Form計算メモ_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         SettingsFolder_Save = IO.Path.Combine(My.Application.Info.DirectoryPath, "Save")
 
         RichTextBoxA.LanguageOption = System.Windows.Forms.RichTextBoxLanguageOptions.UIFonts
@@ -567,7 +567,7 @@ Public Class Form計算メモ
     Private Sub クリップメッセージ(クリップ内容 As String)
         Me.Text = クリップ内容 & " " & My.Resources.をクリップボードにコピーしました
     End Sub
-    Private Sub ButtonFont設定_Click(sender As Object, e As EventArgs) Handles Button設定.Click
+    Private Sub Button設定_Click(sender As Object, e As EventArgs) Handles Button設定.Click
         設定()
     End Sub
     Private Sub 設定()
@@ -590,7 +590,7 @@ Public Class Form計算メモ
         一括計算処理()
     End Sub
 
-    Private Sub Button文字列変換_Click(sender As Object, e As EventArgs) Handles Button半角全角.Click
+    Private Sub Button半角全角_Click(sender As Object, e As EventArgs) Handles Button半角全角.Click
         With New Form文字列変換
             .Form計算メモ = Me
             .Show()

@@ -19,7 +19,7 @@ Public Class Form設定
         End With
     End Sub
 
-    Private Sub CheckBox計算結果の欄を左側に_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox計算結果の欄を右側に.CheckedChanged
+    Private Sub CheckBox計算結果の欄を右側に_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox計算結果の欄を右側に.CheckedChanged
         ' Load sets this box before the form is shown, while CanFocus is False, so that change
         ' neither rewrites the setting nor redoes the layout.
         If Not Me.CanFocus Then Exit Sub
