@@ -243,7 +243,7 @@ Public Class Form計算メモ
 
             If sw Then
                 If isStr OrElse is数字(c) Then
-                    文字列 &= CStr(c)
+                    文字列 &= c
                 Else
                     sw = False
                     fin()
@@ -255,7 +255,7 @@ Public Class Form計算メモ
             Else
                 If isStr Then
                     sw = True
-                    文字列 = CStr(c)
+                    文字列 = c
                     If i > 0 Then
                         c0 = 計算式(i - 1)
                     End If
@@ -274,7 +274,7 @@ Public Class Form計算メモ
         ' Full-width input is narrowed and lowered first so that it passes the a-z and 0-9 range
         ' checks below.
         str = StrConv(str, VbStrConv.Narrow)
-        str = (str.ToLower)
+        str = str.ToLower
 
         Dim s As System.Text.StringBuilder
         s = New System.Text.StringBuilder
@@ -284,7 +284,7 @@ Public Class Form計算メモ
             If Is計算式可能文字(c) Then
                 ' "%" after a digit and not before one becomes "*0.01", so "50%" gives "50*0.01",
                 ' while "5%3" keeps the sign.
-                If CStr(c) = "%" AndAlso
+                If c = "%"c AndAlso
                     is数字(getChar(str, i - 1)) AndAlso
                     Not is数字(getChar(str, i + 1)) Then
                     s.Append("*0.01")
@@ -292,7 +292,7 @@ Public Class Form計算メモ
                     ' A digit before "(" gets a "*", so "2(3+4)" becomes "2*(3+4)". Neighbours are
                     ' read from the unfiltered string, so a dropped character between them blocks
                     ' both rewrites.
-                    If CStr(c) = "(" AndAlso is数字(getChar(str, i - 1)) Then
+                    If c = "("c AndAlso is数字(getChar(str, i - 1)) Then
                         s.Append("*")
                     End If
 

@@ -226,7 +226,7 @@ Public Class Form計算式
                 If LikeLast = "" Then
                     a計算結果 = Me.計算結果(行)
                 Else
-                    a計算結果 = 書式化(CDbl(Me.計算結果(行)), LikeLast)
+                    a計算結果 = 書式化(Me.計算結果(行), LikeLast)
                 End If
                 合計 += Me.計算結果(行)
             Else
@@ -314,21 +314,21 @@ Public Class Form計算式
 
             Select Case 処理対象
                 Case 算術記号, 数式
-                    If CStr(c_n) = "/" Then
-                        c_w = CType("÷", Char)
+                    If c_n = "/"c Then
+                        c_w = "÷"c
                     End If
-                    If CStr(c_n) = "*" Then
-                        c_w = CType("×", Char)
+                    If c_n = "*"c Then
+                        c_w = "×"c
                     End If
             End Select
 
             Select Case 処理対象
                 Case 算術記号
-                    If InStr("/*+-", CStr(c_n)) > 0 Then
+                    If InStr("/*+-", c_n) > 0 Then
                         c_n = c_w
                     End If
                 Case 数式
-                    If InStr("/*+-=", CStr(c_n)) > 0 Then
+                    If InStr("/*+-=", c_n) > 0 Then
                         c_n = c_w
                     End If
                     If 数字類である(c_n) Then
@@ -372,11 +372,11 @@ Public Class Form計算式
 
             Select Case 処理対象
                 Case 算術記号
-                    If InStr("/*+-", CStr(c_n)) > 0 Then
+                    If InStr("/*+-", c_n) > 0 Then
                         c_w = c_n
                     End If
                 Case 数式
-                    If InStr(".=/*+-()÷×", CStr(c_n)) > 0 Then
+                    If InStr(".=/*+-()÷×", c_n) > 0 Then
                         c_w = c_n
                     End If
                     If 数字類である(c_n) Then
@@ -394,11 +394,11 @@ Public Class Form計算式
 
             Select Case 処理対象
                 Case 算術記号, 数式
-                    If CStr(c_w) = "÷" Then
-                        c_w = CType("/", Char)
+                    If c_w = "÷"c Then
+                        c_w = "/"c
                     End If
-                    If CStr(c_w) = "×" Then
-                        c_w = CType("*", Char)
+                    If c_w = "×"c Then
+                        c_w = "*"c
                     End If
             End Select
 
