@@ -145,8 +145,7 @@ Public Class Form計算メモ
 
         答え欄表示()
 
-        Dim f As String = ComboBox書式.Text
-        Button合計.Text = 書式化(total, f)
+        Button合計.Text = 書式化(total, ComboBox書式.Text)
 
     End Sub
     Private Function 行計算(行 As Integer) As Double   'ユーザー入力行で計算する
@@ -180,7 +179,6 @@ Public Class Form計算メモ
         If txt = "" Then Exit Function
 
         Dim x As Double = 計算装置.evaluate(txt)
-        Dim ok As Boolean = 計算装置.ok
         ' The state drives the answer column: " " shows nothing, "+" shows the formatted value,
         ' "=" shows an assignment's raw value in blue.
         Dim jotai As Char = " "
@@ -192,7 +190,7 @@ Public Class Form計算メモ
             jotai = "="
             行計算 = 0
         Else
-            If ok Then
+            If 計算装置.ok Then
                 jotai = "+"
             Else
                 ' When the evaluator fails, a line starting with a digit still counts by its
@@ -663,8 +661,7 @@ Public Class Form計算メモ
             .InitialDirectory = SettingsFolder_Save
             .FileName = FileName
             If .ShowDialog = Windows.Forms.DialogResult.OK Then
-                Dim fn As String = .FileName
-                TextWrite(fn, TextBox1.Text)
+                TextWrite(.FileName, TextBox1.Text)
             End If
         End With
 

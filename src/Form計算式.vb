@@ -259,13 +259,11 @@ Public Class Form計算式
     End Function
 
     Private Sub Button半角化_Click(sender As System.Object, e As System.EventArgs) Handles Button半角化.Click
-        Dim s As String = TextBox1.Text
-        TextBox1.Text = 半角化(s, get処理対象())
+        TextBox1.Text = 半角化(TextBox1.Text, get処理対象())
     End Sub
 
     Private Sub Button全角化_Click(sender As System.Object, e As System.EventArgs) Handles Button全角化.Click
-        Dim s As String = TextBox1.Text
-        TextBox1.Text = 全角化(s, get処理対象())
+        TextBox1.Text = 全角化(TextBox1.Text, get処理対象())
     End Sub
     Private Function get処理対象() As Integer
         Dim s As String = ComboBox処理対象.Text
@@ -548,9 +546,7 @@ Public Class Form計算式
     End Function
 
     Private Sub Button説明_Click(sender As System.Object, e As System.EventArgs)
-        Dim path As String = "Calculator.html"
-
-        ProcessStart(path)
+        ProcessStart("Calculator.html")
 
     End Sub
 
