@@ -189,7 +189,7 @@ Public Class Form計算式
     End Function
     Public Sub 答えデータ表示()
 
-        Dim LikeLast As String
+        Dim 書式 As String
         Dim 答えたデータ As Integer
 
         Dim s As System.Text.StringBuilder
@@ -206,7 +206,7 @@ Public Class Form計算式
             Dim TextBox高 As Integer = (.Height - HS) \ Me.Font高
             答えたデータ = TextBox高
         End With
-        LikeLast = ComboBox書式.Text
+        書式 = ComboBox書式.Text
 
         Dim 先頭行 As Integer = Me.yから行番号(0)
 
@@ -223,10 +223,10 @@ Public Class Form計算式
             If 正常計算(行) Then
 
                 ' An empty format shows the Double's default string form.
-                If LikeLast = "" Then
+                If 書式 = "" Then
                     a計算結果 = Me.計算結果(行)
                 Else
-                    a計算結果 = 書式化(Me.計算結果(行), LikeLast)
+                    a計算結果 = 書式化(Me.計算結果(行), 書式)
                 End If
                 合計 += Me.計算結果(行)
             Else
@@ -238,10 +238,10 @@ Public Class Form計算式
         Next
 
         Me.TextBoxA.Text = s.ToString()
-        If LikeLast = "" Then
+        If 書式 = "" Then
             Me.Button合計.Text = 合計
         Else
-            Me.Button合計.Text = 書式化(合計, LikeLast)
+            Me.Button合計.Text = 書式化(合計, 書式)
         End If
     End Sub
     Private Function 書式化(ByVal 数値 As Double, ByVal 書式 As String) As String
