@@ -389,19 +389,12 @@ Public Class Form計算メモ
 
         For i As Integer = n To n + r
             If i > LineMax Then Exit For
-            Dim str As String = ""
-
-            Select Case 計算状態(i)
-                Case "+"c : str = 書式化(計算結果(i), f)
-                Case "="c
-                    ' Assignment values skip the chosen format; i1 and i2 record each one's start
-                    ' and length for colouring.
-                    str = 計算結果(i).ToString
-                    i1.Add(rtB.Length)
-                    i2.Add(str.Length)
-
-                Case Else : str = ""
-            End Select
+            Dim str As String = 答え(i, f)
+            ' i1 and i2 record each assignment value's start and length for colouring.
+            If 計算状態(i) = "="c Then
+                i1.Add(rtB.Length)
+                i2.Add(str.Length)
+            End If
 
             ' Each row ends with a single vbLf so positions in rtB equal RichTextBox character
             ' positions; with vbCrLf the blue selections would drift by one per row.
@@ -415,6 +408,17 @@ Public Class Form計算メモ
             Next
         End With
     End Sub
+
+    ''' <summary>
+    ''' A line's answer as the answer column shows it: assignment values skip the chosen format.
+    ''' </summary>
+    Private Function 答え(行 As Integer, 書式 As String) As String
+        Select Case 計算状態(行)
+            Case "+"c : Return 書式化(計算結果(行), 書式)
+            Case "="c : Return 計算結果(行).ToString
+            Case Else : Return ""
+        End Select
+    End Function
 
     Private Function 書式化(数値 As Double, 書式 As String) As String
 
@@ -533,13 +537,8 @@ Public Class Form計算メモ
                 Dim lin As String = .Lines(i)
                 Dim ans As String = ""
                 ' The answer column holds only the visible rows, so every line's answer is taken
-                ' from the last pass, formatted as 答え欄表示 shows it.
-                If i <= LineMax Then
-                    Select Case 計算状態(i)
-                        Case "+"c : ans = 書式化(計算結果(i), ComboBox書式.Text)
-                        Case "="c : ans = 計算結果(i).ToString
-                    End Select
-                End If
+                ' from the last pass.
+                If i <= LineMax Then ans = 答え(i, ComboBox書式.Text)
 
                 Dim e As String = ""
                 If ans <> "" Then
